@@ -228,7 +228,7 @@ Public Class CtlGraph
                     dTable.Columns.Add(aColumn)
                 Next
 
-                If sDownFlag <> "" Then
+                If sDownFlag <> "" AndAlso sDownFlag <> "0" Then
                     ' The sort column is typed Decimal before any row is added, because a
                     ' DataColumn cannot change type once it holds data. The Decimal type also
                     ' makes the view sort by value instead of as text.
@@ -274,10 +274,9 @@ Public Class CtlGraph
                 If Not mLabelText = "" Then
                     Dim lastSeries As GraphicsServer.GSNet.SeriesData.Series = Me.graphSeries(UBound(Me.graphSeries))
                     iSelection = mLabelText.Split(CChar("~"))
-                    ' Labels are written from index 1, so the label at index 0 keeps its earlier
-                    ' value.
+                    ' Labels are written from index 0, the first category, like every other label.
                     For jj As Integer = 1 To iSelection.Length
-                        lastSeries.SetValue(CType(9, GraphicsServer.GSNet.SeriesData.SeriesComponent), jj, iSelection(jj - 1))
+                        lastSeries.SetValue(CType(9, GraphicsServer.GSNet.SeriesData.SeriesComponent), jj - 1, iSelection(jj - 1))
                     Next
                 End If
 
