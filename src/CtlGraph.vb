@@ -427,8 +427,8 @@ Public Class CtlGraph
             Dim seriesIndex As Short = 0
             For iRow = iRStart To iREnd
                 If .isNumericRow(iRow) Then
-                    ' For a transposed pie only the first row makes a series, and later rows
-                    ' append their values after it.
+                    ' For a transposed pie only the first numeric row makes a series, and later
+                    ' rows append their values after it.
                     If seriesIndex = 0 Or Not transposedData Then
                         Series(seriesIndex) = New GraphicsServer.GSNet.SeriesData.Series()    'a new series object
                         newSeries = Series(seriesIndex)           'assign the object to the graph observer series object array
@@ -454,9 +454,12 @@ Public Class CtlGraph
                         ' column label.
                         pointIndex += 1
                     Next iCol
+                    seriesIndex += 1S
                 End If
-                seriesIndex += 1S
             Next iRow
+            ' Only numeric rows take a slot, so the label slot follows the last series built.
+            If seriesIndex < seriesCount Then seriesCount = seriesIndex
+            ReDim Preserve Series(seriesCount)
             ' Earlier series are removed so repeated loads do not accumulate.
             chart.RemoveAllSeries()
             For iRow = 0 To CShort(seriesCount - 1)
@@ -465,13 +468,15 @@ Public Class CtlGraph
 
             Dim label As New GraphicsServer.GSNet.SeriesData.Series()    'add a new series to keep labels
             pointIndex = 0
-            ' Transposed labels are the row names from column 1. Otherwise they are the column
-            ' headings from row 0.
+            ' Transposed labels are the names of the numeric rows from column 1. Otherwise they are
+            ' the column headings from row 0.
             If transposedData Then
                 For iCol = iRStart To iREnd
-                    data = dataTable.cell(iCol, 1)
-                    label.SetValue(CType(9, SeriesComponent), pointIndex, data)
-                    pointIndex += 1
+                    If dataTable.isNumericRow(iCol) Then
+                        data = dataTable.cell(iCol, 1)
+                        label.SetValue(CType(9, SeriesComponent), pointIndex, data)
+                        pointIndex += 1
+                    End If
                 Next
             Else
                 For iCol = iCStart To iCEnd
@@ -644,6 +649,8 @@ Public Class CtlGraph
         End Select
         If GraphStyle = 20 Or GraphStyle = 21 Then
             Graph1.Chart.Grid.Axis3DX.IsPareto = True
+        Else
+            Graph1.Chart.Grid.Axis3DX.IsPareto = False
         End If
         ' Example: Bar2D with style 4 gives 140 - 20 = 120.
         ChartType = CType(CInt(ChartType) - baseType, GraphicsServer.GSNet.Charting.ChartType)

@@ -45,7 +45,7 @@ End Module
 
 ''' <summary>
 ''' A caller's own table: rows of "~"-separated cells, row 0 the headings; an empty cell is not
-''' numeric.
+''' numeric, nor a row with no other cell than its name.
 ''' </summary>
 Friend Class TextTable
     Implements ASCDataTable
@@ -56,7 +56,7 @@ Friend Class TextTable
     End Sub
 
     Public Function isNumericRow(ByVal row As Integer) As Boolean Implements ASCDataTable.isNumericRow
-        Return True
+        Return mRows(row).Split("~"c).Skip(1).Any(Function(c) c <> "")
     End Function
 
     Public Function isNumericCol(ByVal row As Integer, ByVal col As Integer) As Boolean Implements ASCDataTable.isNumericCol

@@ -124,6 +124,16 @@ Public Class JobTests
         Assert.Equal("B", result(2).GetLabel(CType(9, SeriesComponent), 1))
         chart.ChartType = 80
         Assert.Same(chart.Grid.AxisX, graph.AxisLabeled())
+
+        ' A row that is not numeric makes no series, and the labels still come last.
+        result = graph.setGraphDataChart(1S, 3S, 2S, 3S, New TextTable("Name~A~B", "r1~1~2", "total~~", "r3~5~6"), chart)
+        Assert.Equal({"r1", "r3"}, Names(chart))
+        Assert.Equal(2, UBound(result))
+        Assert.Equal("B", result(2).GetLabel(CType(9, SeriesComponent), 1))
+        graph.GraphType = 1
+        result = graph.setGraphDataChart(1S, 3S, 2S, 2S, New TextTable("Name~A", "total~", "r2~3", "r3~5"), chart)
+        Assert.Equal({3.0, 5.0}, Values(chart, 0))
+        Assert.Equal("r3", result(1).GetLabel(CType(9, SeriesComponent), 1))
     End Sub
 
     <Fact>

@@ -33,9 +33,14 @@ Public Class RuleTests
             Assert.True(cases(i, 2) = chart.ChartType, $"type {graphType} style {graphStyle}: {chart.ChartType}")
             Assert.False(chart.Grid.Axis3DX.IsPareto)
         Next
-        Dim pareto As Chart = ChartOf(Loaded(ThreeRows, "1|1|-1|3", Sub(g) g.GraphStyle = 21))
+        Dim graph As CtlGraph = Loaded(ThreeRows, "1|1|-1|3", Sub(g) g.GraphStyle = 21)
+        Dim pareto As Chart = ChartOf(graph)
         Assert.Equal(110, pareto.ChartType)
         Assert.True(pareto.Grid.Axis3DX.IsPareto)
+        ' Loaded again with another style, the chart is no longer a Pareto.
+        graph.GraphStyle = 4
+        graph.Active = True
+        Assert.False(pareto.Grid.Axis3DX.IsPareto)
     End Sub
 
     <Fact>
