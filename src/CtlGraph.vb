@@ -439,7 +439,7 @@ Public Class CtlGraph
                         If .isNumericCol(iRow, iCol) Then
                             data = .cell(iRow, iCol)
                             Select Case .columnType(iCol)
-                                Case 1, 2, 4
+                                Case ColumnDataTypes.COLUMN_BINARY, ColumnDataTypes.COLUMN_FLOAT, ColumnDataTypes.COLUMN_PACKED
 
                                     ' Matching is case-sensitive, and a credit mark becomes a
                                     ' minus. Example: "$1,200CR" becomes "1,200-".

@@ -31,6 +31,6 @@ Public Class GraphGrid
     End Function
 
     Public Function columnType(ByVal col As Integer) As Integer Implements ASCDataTable.columnType
-        Return 4
+        Return ColumnDataTypes.COLUMN_PACKED
     End Function
 End Class
