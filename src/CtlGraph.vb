@@ -246,25 +246,23 @@ Public Class CtlGraph
                 'attach the table object to the datagrid
                 DataGrid1.DataSource = dTable
 
-                Dim iCStart, iCEnd, iRStart, iREnd As Integer
+                Dim iRStart, iREnd, iCEnd, iCStart As Integer
                 'selection properties
                 iSelection = mSelection.Split(CChar("|"))
-                iCStart = Short.Parse(iSelection(0))
-                iREnd = Short.Parse(iSelection(1))
-                iCEnd = Short.Parse(iSelection(2))
-                iRStart = Short.Parse(iSelection(3))
-                ' These two become the function's column bounds, shifted up by one.
-                iREnd += 1
-                iRStart += 1
-                If (iCEnd < 0) Then iCEnd = dTable.Rows.Count
+                iRStart = Short.Parse(iSelection(0))
+                iCStart = Short.Parse(iSelection(1))
+                iREnd = Short.Parse(iSelection(2))
+                iCEnd = Short.Parse(iSelection(3))
+                ' The column bounds are shifted up by one.
+                iCStart += 1
+                iCEnd += 1
+                If (iREnd < 0) Then iREnd = dTable.Rows.Count
 
                 Dim gridData As New GraphGrid(DataGrid1)
 
-                ' Arguments bind by position. Selection fields 0 and 2 become the function's row
-                ' range, and fields 1 and 3 become its column range.
-                graphSeries = setGraphDataChart(CShort(iCStart), _
-                                                CShort(iCEnd), CShort(iREnd), _
-                                                CShort(iRStart), gridData, Graph1.Chart)
+                graphSeries = setGraphDataChart(CShort(iRStart), _
+                                                CShort(iREnd), CShort(iCStart), _
+                                                CShort(iCEnd), gridData, Graph1.Chart)
                 'put data now into graph
 
                 LoadFormStoreValues()   'call the load form method to initialize form values, and store objects
