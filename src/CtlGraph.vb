@@ -469,9 +469,9 @@ Public Class CtlGraph
             ' Transposed labels are the names of the numeric rows from column 1. Otherwise they are
             ' the column headings from row 0.
             If transposedData Then
-                For iCol = iRStart To iREnd
-                    If dataTable.isNumericRow(iCol) Then
-                        data = dataTable.cell(iCol, 1)
+                For iRow = iRStart To iREnd
+                    If dataTable.isNumericRow(iRow) Then
+                        data = dataTable.cell(iRow, 1)
                         label.SetValue(CType(9, SeriesComponent), pointIndex, data)
                         pointIndex += 1
                     End If
