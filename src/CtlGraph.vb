@@ -199,7 +199,7 @@ Public Class CtlGraph
             ' still reaches the caller.
             mActive = True
             Try
-                Dim iSelection(), sParseArrays(), sTmp, sDownFlag As String
+                Dim iSelection(), sParseArrays(), sDownFlag As String
                 Dim aColumn As DataColumn
                 Dim iRow, iCol, iSortIndex As Integer
 
@@ -238,8 +238,7 @@ Public Class CtlGraph
 
                 'add all the rows
                 For iRow = 1 To sParseArrays.Length - 2
-                    sTmp = sParseArrays(iRow)
-                    iSelection = sTmp.Split(CChar("~"))
+                    iSelection = sParseArrays(iRow).Split(CChar("~"))
                     dTable.Rows.Add(iSelection)
                 Next
 
@@ -525,7 +524,7 @@ Public Class CtlGraph
                 ' The font is replaced only when its size changes, so repeated resizes do not
                 ' force a relayout.
                 If LegendLabelHeight <> Graph1.Chart.Legend.TextFormat.Font.SizeInPoints Then
-                    Graph1.Chart.Legend.TextFormat.Font = New Font("Arial", CSng(LegendLabelHeight))
+                    Graph1.Chart.Legend.TextFormat.Font = New Font("Arial", LegendLabelHeight)
                     ReRender = True
                 End If
                 LegendSpace = Graph1.Chart.Legend.Size.Width + 25
@@ -603,7 +602,7 @@ Public Class CtlGraph
                 ChartOrd = CType(100, GraphicsServer.GSNet.Charting.ChartType) 'bar
                 ChartBarStyle(ChartOrd, chosenStyle)
         End Select
-        Graph1.Chart.ChartType = CType(ChartOrd, GraphicsServer.GSNet.Charting.ChartType)
+        Graph1.Chart.ChartType = ChartOrd
     End Sub
 
     ''' <summary>
